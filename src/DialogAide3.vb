@@ -1,0 +1,6 @@
+Public Class DialogAide3
+
+    Private Sub OK_Click(sender As Object, e As EventArgs) Handles OK.Click
+        Me.Close()
+    End Sub
+End Class
