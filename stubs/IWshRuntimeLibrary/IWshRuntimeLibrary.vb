@@ -1,6 +1,6 @@
-' Stand-in for the Windows Script Host object library (IWshRuntimeLibrary), a COM library
-' that this machine doesn't have: only the members that InstallerStudysV5 calls.
-' Save writes the shortcut file at its path, holding the target path as plain text.
+' Remplaçant de la bibliothèque COM Windows Script Host (IWshRuntimeLibrary), absente ici :
+' seulement les membres qu'InstallerStudysV5 appelle. Save écrit le fichier du raccourci à son
+' chemin, avec pour contenu le chemin de sa cible en texte simple.
 
 Public Interface IWshShortcut
     Property TargetPath As String
