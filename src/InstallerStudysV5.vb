@@ -35,7 +35,7 @@ Public Class InstallerStudysV5
         NomFichier_classeur_collegeSVGR = "studys_ClasseurCollege2016SVGR.dotm"
 
         'adresse Web des modèles pour les versions GR (Grand format et Grand format Synthèse vocale)
-        Dim adresse As String = "https://studys.example/static/downloads/"
+        Dim adresse As String = If(Environment.GetEnvironmentVariable("ADRESSE_MODELES"), "https://studys.example/static/downloads/")
 
         'créer une méthode d'association avec le bouton pour la sélection du dossier
         FolderBrowserDialog1 = New FolderBrowserDialog
@@ -257,7 +257,7 @@ Public Class InstallerStudysV5
                         Dim cheminRaccourci As String
                         Chemin = Environment.GetFolderPath(System.Environment.SpecialFolder.DesktopDirectory)
                         ' créer l'adresse du raccourci
-                        cheminRaccourci = FichierRecherche.Substring(0, FichierRecherche.Length - 4)
+                        cheminRaccourci = FichierRecherche.Substring(0, FichierRecherche.Length - 5)
 
                         Dim objShortcut As IWshRuntimeLibrary.IWshShortcut = CType(wsh.CreateShortcut(Chemin & "\" & cheminRaccourci & ".lnk"), IWshRuntimeLibrary.IWshShortcut)
                         objShortcut.TargetPath = dossierDestination & "\" & FichierRecherche
