@@ -65,10 +65,10 @@ Public Class InstallerStudysV5
         Dim RepertoireUser As String
         UserName = System.Environment.UserName 'récupère l'ID de connexion de l'utilisateur 
 
-        'modifier la chaine pour obtenir l'adresse du dossier à partir de l'ID de l'utilisateur connecté 
-        RepertoireUser = "C:\Users\" + UserName + "\AppData\Roaming\Microsoft\Templates"
+        'obtenir l'adresse du dossier à partir du dossier AppData\Roaming du profil de l'utilisateur connecté
+        RepertoireUser = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) + "\Microsoft\Templates"
         Dim RepertoireStartup As String 'créer la variable pour l'adresse du dossier STARTUP
-        RepertoireStartup = "C:\Users\" + UserName + "\AppData\Roaming\Microsoft\Word\STARTUP"
+        RepertoireStartup = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) + "\Microsoft\Word\STARTUP"
 
         'définir le fichier à installer en fonction des boutons radio choisis
         Dim FichierParent As String = "" 'créer la variable pour le dossier du fichier à installer
@@ -273,6 +273,8 @@ Public Class InstallerStudysV5
             End If
         Catch ex As Exception
             MsgBox("Erreur " & ex.Message)
+            supprimerRepertoire(dossierTemp)
+            supprimerRepertoire(dossierTempLocal)
             Exit Sub
         End Try
         DialogMessage3.ShowDialog()

@@ -33,7 +33,7 @@ Public Class InstallationTests
     <Fact>
     Public Sub UnPaquetAbsentDuServeurArreteLInstallation()
         Assert.Equal({"Impossible de télécharger le fichier"}, Cliquer(fenetre.Installer))
-        Assert.False(Directory.Exists(Path.Combine(dossier, "C:")))
+        Assert.False(Directory.Exists(Microsoft()))
     End Sub
 
     <Fact>
@@ -69,7 +69,7 @@ Public Class InstallationTests
         fenetre.RechercheLocale.PerformClick()
         fenetre.CollegeGR.PerformClick()
         Assert.Equal({"Arrêt de l'installation"}, Cliquer(fenetre.Installer))
-        Assert.False(Directory.Exists(Path.Combine(dossier, "C:")))
+        Assert.False(Directory.Exists(Microsoft()))
     End Sub
 
     <Fact>
@@ -80,6 +80,6 @@ Public Class InstallationTests
         fenetre.CollegeGR.PerformClick()
         Dim vues = Cliquer(fenetre.Installer, local)
         Assert.StartsWith("Erreur lors de l'extraction de l'archive .zip", Assert.Single(vues))
-        Assert.False(Directory.Exists(Path.Combine(dossier, "C:")))
+        Assert.False(Directory.Exists(Microsoft()))
     End Sub
 End Class

@@ -46,8 +46,9 @@ Friend Class Utilisateur
     End Sub
 End Class
 
-' La fenêtre telle que le programme l'affiche, dans un dossier à elle qui est le dossier courant :
-' sous Mono (MONO_IOMAP=all), les chemins C:\Users\... et le dossier Temp du programme y arrivent.
+' La fenêtre telle que le programme l'affiche, dans un dossier à elle qui est le dossier courant,
+' où arrive le dossier Temp du programme sous Mono (MONO_IOMAP=all), et qui tient aussi le dossier
+' AppData\Roaming du profil (ApplicationData, que Mono lit dans XDG_CONFIG_HOME).
 Public MustInherit Class EssaiFenetre
     Implements IDisposable
 
@@ -58,6 +59,7 @@ Public MustInherit Class EssaiFenetre
     Protected Sub New()
         Directory.CreateDirectory(dossier)
         Environment.CurrentDirectory = dossier
+        Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", Path.Combine(dossier, "Roaming"))
         fenetre.Show()
     End Sub
 
@@ -69,14 +71,15 @@ Public MustInherit Class EssaiFenetre
         End Using
     End Function
 
-    'le chemin sous C:\Users\<utilisateur>\AppData\Roaming\Microsoft
+    'le chemin sous AppData\Roaming\Microsoft
     Protected Function Microsoft(ParamArray chemin() As String) As String
-        Return Path.Combine({dossier, "C:", "Users", Environment.UserName, "AppData", "Roaming", "Microsoft"}.Concat(chemin).ToArray())
+        Return Path.Combine({Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), "Microsoft"}.Concat(chemin).ToArray())
     End Function
 
     Public Sub Dispose() Implements IDisposable.Dispose
         fenetre.Dispose()
         Environment.CurrentDirectory = dossierInitial
+        Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", Nothing)
         'rm, car Directory.Delete de Mono ne supprime pas les dossiers dont le nom garde un \ (laissés par ZipFile)
         Process.Start("rm", "-rf " & dossier).WaitForExit()
     End Sub
