@@ -61,9 +61,7 @@ Public Class InstallerStudysV5
         My.Computer.FileSystem.CreateDirectory(dossierTemp)
 
         'Récupérer le répertoire du profil utilisateur
-        Dim UserName As String
         Dim RepertoireUser As String
-        UserName = System.Environment.UserName 'récupère l'ID de connexion de l'utilisateur 
 
         'obtenir l'adresse du dossier à partir du dossier AppData\Roaming du profil de l'utilisateur connecté
         RepertoireUser = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) + "\Microsoft\Templates"
